@@ -20,7 +20,7 @@ Public Class GLPolicyTab
     ''' Runs alongside the base class handler for the same event.
     ''' </summary>
     Private Sub WebTab1_SelectedIndexChanged(sender As Object, e As Infragistics.Web.UI.LayoutControls.TabSelectedIndexChangedEventArgs) Handles WebTab1.SelectedIndexChanged
-        Response.Write("Tab Clicked Of GLPolicy Tab:" & e.OldIndex.ToString)
+        Response.Write("Tab Clicked Of GLPolicy Tab:" & e.NewIndex.ToString)
     End Sub
 
 End Class

@@ -34,17 +34,17 @@ Public Class MainPageTests
     End Sub
 
     <Fact>
-    Public Sub ClickingATabWritesOldAndNewIndexAheadOfThePageAndSelectsIt()
+    Public Sub ClickingATabWritesItsIndexFromBothHandlersAheadOfThePageAndSelectsIt()
         Dim page = ClickTab(OpenPage(), 1)
-        Assert.StartsWith("Tab Clicked Of GLPolicy Tab:0Tab Clicked Of BaseTabControl:1<", page)
+        Assert.StartsWith("Tab Clicked Of GLPolicy Tab:1Tab Clicked Of BaseTabControl:1<", page)
         Assert.Equal("Accounts", SelectedTab(page))
     End Sub
 
     <Fact>
-    Public Sub ASecondClickReportsTheFirstClickedTabAsOldAndTheSelectedTabWritesNothing()
+    Public Sub ClickingTheSelectedTabWritesNothingAndAnotherTabIsStillReported()
         Dim page = ClickTab(ClickTab(OpenPage(), 1), 1)
         Assert.DoesNotContain("Tab Clicked", page)
-        Assert.StartsWith("Tab Clicked Of GLPolicy Tab:1Tab Clicked Of BaseTabControl:2<", ClickTab(page, 2))
+        Assert.StartsWith("Tab Clicked Of GLPolicy Tab:2Tab Clicked Of BaseTabControl:2<", ClickTab(page, 2))
     End Sub
 
 End Class
