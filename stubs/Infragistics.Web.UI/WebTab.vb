@@ -21,7 +21,6 @@ Namespace Infragistics.Web.UI.LayoutControls
 
     Public Class TabSelectedIndexChangedEventArgs
         Inherits EventArgs
-        Public Property OldIndex As Integer
         Public Property NewIndex As Integer
     End Class
 
@@ -75,7 +74,7 @@ Namespace Infragistics.Web.UI.LayoutControls
             Dim newIndex = Integer.Parse(eventArgument)
             If newIndex = oldIndex Then Return
             SelectedIndex = newIndex
-            RaiseEvent SelectedIndexChanged(Me, New TabSelectedIndexChangedEventArgs With {.OldIndex = oldIndex, .NewIndex = newIndex})
+            RaiseEvent SelectedIndexChanged(Me, New TabSelectedIndexChangedEventArgs With {.NewIndex = newIndex})
         End Sub
 
     End Class
