@@ -8,7 +8,7 @@ Public Class GLPolicyTab
         ' Must be set before TabManager's Load, which dereferences it; as a WithEvents field,
         ' assigning it also hooks the base handler.
         BaseTabControl = WebTab1
-          BaseTabControl.AutoPostBackFlags.SelectedIndexChanged = Infragistics.Web.UI.AutoPostBackFlag.On
+        BaseTabControl.AutoPostBackFlags.SelectedIndexChanged = Infragistics.Web.UI.AutoPostBackFlag.On
         BaseTabControl.ID = "TabCtrl"
         MyBase.ID = "GlPolicyTab"
         EnableViewState = True
